@@ -15,6 +15,7 @@ run=$(mktemp -d)
 sed -e "s|@PORT@|$PORT|" -e "s|@RUN@|$run|g" -e "s|@SITE@|$SITE|" -e "s|@STUBS@|$PWD/stubs|" stubs/nginx.conf > "$run/nginx.conf"
 fastcgi-mono-server4 /applications=/:"$SITE" /socket=unix:"$run/fastcgi.sock" &
 fastcgi=$!
+until [ -S "$run/fastcgi.sock" ]; do kill -0 $fastcgi; sleep 0.1; done
 nginx -e stderr -c "$run/nginx.conf" &
 web=$!
 trap 'kill $fastcgi $web 2>/dev/null; wait; rm -rf "$run"' EXIT
