@@ -224,9 +224,8 @@ Partial Class admin_users_add
 
         If dt.Rows.Count = 0 Then
             HttpContext.Current.Session("FunctionCall") = "Page = " & Me.Page.Request.Url.AbsolutePath & ", Method = " & MethodBase.GetCurrentMethod.Name.ToString
-            ' Because endResponse is False, execution goes on after the redirect, so the rest of
-            ' this method and Page_Load still run.
-            Response.Redirect("/error/recordnotfound.aspx", False)
+            ' The redirect ends the response, so nothing below runs when no domain is set up.
+            Response.Redirect("/error/recordnotfound.aspx", True)
         Else
             For Each row As DataRow In dt.Rows
                 Dim Combo As New RadComboBoxItem(row("ADDomainNetBIOS"), row("SiteID").ToString())
@@ -301,6 +300,7 @@ Partial Class admin_users_add
         Else
             AD_UI1.Visible = True
             AD_UI2.Visible = False
+            UserPrincipalNameFields.Visible = True
             Password_RequiredFieldValidator.Enabled = False
         End If
 
