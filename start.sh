@@ -13,7 +13,7 @@ export MONO_IOMAP=all
 
 run=$(mktemp -d)
 sed -e "s|@PORT@|$PORT|" -e "s|@RUN@|$run|g" -e "s|@SITE@|$SITE|" -e "s|@STUBS@|$PWD/stubs|" stubs/nginx.conf > "$run/nginx.conf"
-fastcgi-mono-server4 /applications=/:"$SITE" /socket=unix:"$run/fastcgi.sock" &
+fastcgi-mono-server4 /applications=/:"$SITE" /socket=unix /filename="$run/fastcgi.sock" &
 fastcgi=$!
 until [ -S "$run/fastcgi.sock" ]; do kill -0 $fastcgi; sleep 0.1; done
 nginx -e stderr -c "$run/nginx.conf" &

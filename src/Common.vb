@@ -25,7 +25,6 @@ Namespace Passwordstate
         Public Shared Function ReturnCSSStyling() As String
 
             Return "<style type=""text/css"">" & Environment.NewLine &
-                "body { font-family: Segoe UI, Arial, sans-serif; font-size: 13px; }" & Environment.NewLine &
                 ".title { font-size: 18px; font-weight: bold; }" & Environment.NewLine &
                 ".line { border-bottom: 2px solid #86929e; margin: 4px 0 12px 0; }" & Environment.NewLine &
                 ".requiredField { color: red; }" & Environment.NewLine &
