@@ -6,7 +6,6 @@ set -euo pipefail
 cd "$(dirname "$0")"
 PORT=${PORT:-8080}
 SITE=${SITE:-$PWD/src}
-export MONO_IOMAP=all
 
 [ -n "${NO_BUILD:-}" ] || dotnet build src/App.vbproj -nologo -v quiet
 [ -f "$SITE/App_Data/users.db" ] || cat src/App_Data/schema.sql stubs/sample-data.sql | sqlite3 "$SITE/App_Data/users.db"

@@ -3,7 +3,6 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/App.Tests.vbproj -nologo -v quiet
-export MONO_IOMAP=all
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 status=0
 mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" tests/bin/App.Tests.dll --work=tests/bin --noheader --inprocess || status=$?
