@@ -41,9 +41,11 @@ Partial Class admin_users_add
                 QueryADDomains()
                 Password_RequiredFieldValidator.Enabled = False
 
-                ' Needs an item whose text equals Session("DefaultDomain"). If none matches,
-                ' FindItemByText returns Nothing and setting Selected fails.
-                ADDomainComboBox.Items.FindItemByText(Session("DefaultDomain")).Selected = True
+                ' Selects the item whose text equals Session("DefaultDomain"). If none matches,
+                ' such as when no domain is flagged as default, the selection is left unchanged.
+                If ADDomainComboBox.Items.FindItemByText(Session("DefaultDomain")) IsNot Nothing Then
+                    ADDomainComboBox.Items.FindItemByText(Session("DefaultDomain")).Selected = True
+                End If
             End If
 
             ' Site preselection runs only in domain mode, because it selects items in
@@ -65,10 +67,12 @@ Partial Class admin_users_add
 
     Sub PreSelectSiteLocation()
 
-        ' The "Internal" site uses the default domain and requires a password.
+        ' The "Internal" site uses the default domain, where one is listed, and requires a password.
         If Sites.SelectedItem.Text = "Internal" Then
             Password_RequiredFieldValidator.Enabled = True
-            ADDomainComboBox.Items.FindItemByText(Session("DefaultDomain")).Selected = True
+            If ADDomainComboBox.Items.FindItemByText(Session("DefaultDomain")) IsNot Nothing Then
+                ADDomainComboBox.Items.FindItemByText(Session("DefaultDomain")).Selected = True
+            End If
         Else
             ' Domain item values are SiteIDs, so this selects the domain tied to the chosen site.
             ' If there is no match, the selection is left unchanged.

@@ -48,6 +48,10 @@ Public Class PageTests
             Assert.AreEqual(200, browser.Status)
             Assert.IsFalse(browser.Shows("AD_UI1"))
             Assert.IsTrue(browser.Shows("AD_UI2"))
+            browser.Post("Sites", "1", "__EVENTTARGET", "Sites")
+            browser.Post("Sites", "0", "__EVENTTARGET", "Sites")
+            Assert.AreEqual(200, browser.Status)
+            CollectionAssert.AreEqual({"Auditors", "Backup Operators"}, browser.Texts("SearchResultsListBox"))
         End Using
     End Sub
 
@@ -133,15 +137,20 @@ Public Class PageTests
     End Sub
 
     <Test>
-    Public Sub WithNoDomainSetUpTheUserIsSentToRecordNotFound()
+    Public Sub WithNoDomainSetUpTheUserIsSentToRecordNotFoundAndWithNoDefaultThePageOpens()
         _site.Sql("CREATE TABLE Kept AS SELECT * FROM ADDomains; DELETE FROM ADDomains;")
         Try
             Dim browser As New Browser(_site, "dom\admin", "admin")
             browser.Open()
             Assert.AreEqual(302, browser.Status)
             StringAssert.EndsWith("/error/recordnotfound.aspx", browser.Location)
+            _site.Sql("INSERT INTO ADDomains SELECT * FROM Kept; UPDATE ADDomains SET DefaultDomain = 'False';")
+            browser = New Browser(_site, "dom\admin", "admin")
+            browser.Open()
+            Assert.AreEqual(200, browser.Status)
+            CollectionAssert.AreEqual({"Auditors", "Backup Operators"}, browser.Texts("SearchResultsListBox"))
         Finally
-            _site.Sql("INSERT INTO ADDomains SELECT * FROM Kept; DROP TABLE Kept;")
+            _site.Sql("DELETE FROM ADDomains; INSERT INTO ADDomains SELECT * FROM Kept; DROP TABLE Kept;")
         End Try
     End Sub
 End Class
