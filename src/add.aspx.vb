@@ -227,7 +227,7 @@ Partial Class admin_users_add
         dt = ActiveDirectory.QueryADDomains("", "", "True")
 
         If dt.Rows.Count = 0 Then
-            HttpContext.Current.Session("FunctionCall") = "Page = " & Me.Page.Request.Url.AbsolutePath & ", Method = " & MethodBase.GetCurrentMethod.Name.ToString
+            HttpContext.Current.Session("FunctionCall") = "Page = " & Me.Page.Request.Url.AbsolutePath & ", Method = " & MethodBase.GetCurrentMethod.Name
             ' The redirect ends the response, so nothing below runs when no domain is set up.
             Response.Redirect("/error/recordnotfound.aspx", True)
         Else
