@@ -160,8 +160,6 @@ Partial Class admin_users_add
 
     Sub QueryLocalSecurityGroups(ByVal UserID As String, ByVal SecurityGroupName As String)
 
-        Dim SearchBy As String = ""
-        Dim SearchValue As String = ""
         Dim dt As New DataTable
         SearchResultsListBox.Items.Clear()
 
@@ -220,9 +218,7 @@ Partial Class admin_users_add
 
     Sub QueryADDomains()
 
-        Dim SearchBy As String = ""
         Dim dt As New DataTable
-        Dim SearchValue As String = ""
 
         dt = ActiveDirectory.QueryADDomains("", "", "True")
 
